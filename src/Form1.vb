@@ -150,7 +150,7 @@ Public Class Form1
                     ' The one-time restart therefore fires during the chosen minute.
                     If DateTimePicker1.Value.ToString("HH:mm dd.MM.yy") = Label1.Text Then
 
-                        Label2.Text = "Neustart initiert"
+                        Label3.Text = "Neustart initiert"
                         Button2.PerformClick()
                         neustartcommands()
 

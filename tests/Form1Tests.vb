@@ -54,4 +54,89 @@ Public Class Form1Tests
         AssertRestarted()
     End Sub
 
+    <Theory>
+    <InlineData(0, True)>
+    <InlineData(1, False)>
+    Public Sub WeekdayBoxLimitsTheRestartToItsDay(daysAhead As Integer, fires As Boolean)
+        CType(form.Controls("cb_" & DateTime.Now.AddDays(daysAhead).ToString("dddd")), CheckBox).Checked = True
+        If fires Then
+            AssertRestarted()
+        Else
+            Pump(2.5)
+            Assert.False(File.Exists(shutDownLog))
+            Assert.True(form.Timer1.Enabled)
+            Assert.NotEqual("Neustart initiert", form.Label3.Text)
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub OneTimeRestartFiresAtTheChosenMinute()
+        form.Button2.PerformClick()
+        form.CheckBox2.Checked = True
+        form.MaskedTextBox1.Text = DateTime.Now.AddHours(1).ToString("HH:mm")
+        form.DateTimePicker1.Value = DateTime.Now
+        form.Button1.PerformClick()
+        AssertRestarted()
+    End Sub
+
+    <Fact>
+    Public Sub StartLocksTheSettingsAndStopUnlocksThemWithoutRestart()
+        Assert.True(form.Timer1.Enabled)
+        Assert.False(form.CheckBox1.Enabled Or form.CheckBox2.Enabled Or form.MaskedTextBox1.Enabled)
+        form.Button2.PerformClick()
+        Assert.False(form.Timer1.Enabled)
+        Assert.True(form.CheckBox1.Enabled And form.CheckBox2.Enabled And form.MaskedTextBox1.Enabled)
+        Pump(2.5)
+        Assert.False(File.Exists(shutDownLog))
+    End Sub
+
+    <Fact>
+    Public Sub AbbruchStopsAndAbortsTheRestart()
+        form.Button3.PerformClick()
+        Assert.Equal("/a", Asked())
+        Assert.False(form.Timer1.Enabled)
+    End Sub
+
+    <Theory>
+    <InlineData("12", False)>
+    <InlineData("ab:cd", False)>
+    <InlineData("23:59", True)>
+    Public Sub TimeBoxKeepsTheFocusUntilTheTimeIsValid(time As String, passes As Boolean)
+        form.Button2.PerformClick()
+        form.MaskedTextBox1.Text = time
+        form.MaskedTextBox1.Focus()
+        form.Button1.Focus()
+        Assert.Equal(Not passes, form.ActiveControl Is form.MaskedTextBox1)
+    End Sub
+
+    <Fact>
+    Public Sub ModeBoxesExcludeEachOther()
+        form.Button2.PerformClick()
+        form.CheckBox2.Checked = True
+        Assert.False(form.CheckBox1.Checked Or form.MaskedTextBox1.Enabled)
+        Assert.True(form.DateTimePicker1.Enabled)
+        form.CheckBox1.Checked = True
+        Assert.False(form.CheckBox2.Checked Or form.DateTimePicker1.Enabled)
+        Assert.True(form.MaskedTextBox1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAreSavedAndShownAgain()
+        Dim time As String = DateTime.Now.AddHours(1).ToString("HH:mm")
+        Dim chosen As DateTime = DateTime.Today.AddDays(2).AddHours(8)
+        form.MaskedTextBox1.Text = time
+        form.cb_Freitag.Checked = True
+        form.DateTimePicker1.Value = chosen
+        Assert.True(My.Settings.cb_Freitag)
+        Assert.Equal(chosen, My.Settings.DateTimerPicker1Value)
+        form.Close()
+        My.Settings.Reload()
+        Assert.Equal(time, My.Settings.restarttime_daily)
+        form = New Form1()
+        form.Show()
+        Assert.Equal(time, form.MaskedTextBox1.Text)
+        Assert.True(form.cb_Freitag.Checked)
+        Assert.Equal(chosen, form.DateTimePicker1.Value)
+    End Sub
+
 End Class
