@@ -237,7 +237,7 @@ Public Class Form1
 
     Private Sub startrestart()
 
-        If MaskedTextBox1.Text = "" Then
+        If CheckBox2.Checked = False And MaskedTextBox1.Text = "" Then
 
             Button2.PerformClick()
             MsgBox("Uhrzeit darf nicht leer sein")
@@ -289,7 +289,7 @@ Public Class Form1
         ' and 59.
         Dim trimmedTextBoxValue As String = MaskedTextBox1.Text.Replace(":", "").Trim()
 
-        ' An empty value passes validation here and is rejected later by startrestart.
+        ' An empty value passes validation here and is rejected later by startrestart in the daily mode.
         If trimmedTextBoxValue = String.Empty Then
             Exit Sub
         End If
@@ -321,8 +321,9 @@ Public Class Form1
                         MsgBox("Wir haben nur 59 Minuten! Wähle 00 bis 59")
                         e.Cancel = True
                     Else
-                        ' We did it! MaskedTextBox1 now contains valid numbers for HH and MM
-                        ' but still could be empty
+                        ' We did it! MaskedTextBox1 now contains valid numbers for HH and MM,
+                        ' written as "HH:mm" like the time that Timer1_Tick compares it with
+                        MaskedTextBox1.Text = trimmedTextBoxValue.Substring(0, 2) + ":" + trimmedTextBoxValue.Substring(2, 2)
                     End If
                 End If
             End If
@@ -331,8 +332,10 @@ Public Class Form1
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
-        ' The log file exists only after the first logged restart.
-        Dim p As Process = Process.Start(mydocpath + "\RestartLogFile.txt")
+        ' The log file exists only after the first logged restart; until then there is nothing to open.
+        If File.Exists(mydocpath + "\RestartLogFile.txt") Then
+            Dim p As Process = Process.Start(mydocpath + "\RestartLogFile.txt")
+        End If
 
     End Sub
 

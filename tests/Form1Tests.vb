@@ -49,8 +49,15 @@ Public Class Form1Tests
         Assert.False(form.Timer1.Enabled)
     End Sub
 
-    <Fact>
-    Public Sub DailyRestartFiresAtTheSetTime()
+    <Theory>
+    <InlineData("HH:mm")>
+    <InlineData("HHmm")>
+    Public Sub DailyRestartFiresAtTheSetTime(typed As String)
+        form.Button2.PerformClick()
+        form.MaskedTextBox1.Text = DateTime.Now.ToString(typed)
+        form.MaskedTextBox1.Focus()
+        form.Button1.Focus()
+        form.Button1.PerformClick()
         AssertRestarted()
     End Sub
 
@@ -107,6 +114,12 @@ Public Class Form1Tests
         form.MaskedTextBox1.Focus()
         form.Button1.Focus()
         Assert.Equal(Not passes, form.ActiveControl Is form.MaskedTextBox1)
+    End Sub
+
+    <Fact>
+    Public Sub LogLinkOpensNothingBeforeTheFirstRestart()
+        Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.Null(Record.Exception(Sub() onLinkClicked.Invoke(form.LinkLabel1, {New LinkLabelLinkClickedEventArgs(form.LinkLabel1.Links(0))})))
     End Sub
 
     <Fact>
