@@ -323,7 +323,7 @@ Public Class Form1
                     Else
                         ' We did it! MaskedTextBox1 now contains valid numbers for HH and MM,
                         ' written as "HH:mm" like the time that Timer1_Tick compares it with
-                        MaskedTextBox1.Text = trimmedTextBoxValue.Substring(0, 2) + ":" + trimmedTextBoxValue.Substring(2, 2)
+                        MaskedTextBox1.Text = returnValue.ToString("00") + ":" + returnValue2.ToString("00")
                     End If
                 End If
             End If
