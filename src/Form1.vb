@@ -7,10 +7,10 @@ Public Class Form1
     Sub neustartcommands()
         ' The restart is scheduled 60 seconds ahead. During that window, Button3 can cancel it
         ' with "/a".
-        Dim p As Process = Process.Start("ShutDown", "/r /t 60")
+        Process.Start("ShutDown", "/r /t 60")
         ' The True argument opens the log for appending, and the file is created on the first
         ' restart.
-        Using w As StreamWriter = New StreamWriter(mydocpath + Convert.ToString("\RestartLogFile.txt"), True)
+        Using w As StreamWriter = New StreamWriter(mydocpath + "\RestartLogFile.txt", True)
             w.WriteLine(DateTime.Now.ToString("yyyy-MM-dd @ HH:mm: ") + "Neustart durchgeführt")
         End Using
     End Sub
@@ -271,7 +271,7 @@ Public Class Form1
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         Button2.PerformClick()
-        Dim p As Process = Process.Start("ShutDown", "/a")
+        Process.Start("ShutDown", "/a")
 
     End Sub
 
@@ -334,7 +334,7 @@ Public Class Form1
 
         ' The log file exists only after the first logged restart; until then there is nothing to open.
         If File.Exists(mydocpath + "\RestartLogFile.txt") Then
-            Dim p As Process = Process.Start(mydocpath + "\RestartLogFile.txt")
+            Process.Start(mydocpath + "\RestartLogFile.txt")
         End If
 
     End Sub
