@@ -301,29 +301,29 @@ Public Class Form1
         End If
 
         ' An attempt to test the first two numbers
-        Dim returnValue As Integer
-        If Not Integer.TryParse(trimmedTextBoxValue.Substring(0, 2), returnValue) Then
+        Dim hours As Integer
+        If Not Integer.TryParse(trimmedTextBoxValue.Substring(0, 2), hours) Then
             e.Cancel = True
         Else ' If it IS a number, then we're here
             ' Is it within our acceptable range?
-            If returnValue < 0 OrElse returnValue > 23 Then
+            If hours < 0 OrElse hours > 23 Then
                 MsgBox("Wir haben nur 24 Stunden! Wähle 00 bis 23")
                 e.Cancel = True
             Else
 
                 ' Let's try the next Integer.TryParse
-                Dim returnValue2 As Integer
-                If Not Integer.TryParse(trimmedTextBoxValue.Substring(2, 2), returnValue2) Then
+                Dim minutes As Integer
+                If Not Integer.TryParse(trimmedTextBoxValue.Substring(2, 2), minutes) Then
                     e.Cancel = True
                 Else ' If it IS a number, then we're here
                     ' Is it within our acceptable range?
-                    If returnValue2 < 0 OrElse returnValue2 > 59 Then
+                    If minutes < 0 OrElse minutes > 59 Then
                         MsgBox("Wir haben nur 59 Minuten! Wähle 00 bis 59")
                         e.Cancel = True
                     Else
                         ' We did it! MaskedTextBox1 now contains valid numbers for HH and MM,
                         ' written as "HH:mm" like the time that Timer1_Tick compares it with
-                        MaskedTextBox1.Text = returnValue.ToString("00") + ":" + returnValue2.ToString("00")
+                        MaskedTextBox1.Text = hours.ToString("00") + ":" + minutes.ToString("00")
                     End If
                 End If
             End If
